@@ -53,7 +53,7 @@ Public Class Connect
 
             Dim allCommandBars As CommandBars = CType(_applicationObject.CommandBars, CommandBars)
 
-            Dim menuBar As CommandBar = allCommandBars.Item("MenuBar")
+            Dim menuBar As Microsoft.VisualStudio.CommandBars.CommandBar = allCommandBars.Item("MenuBar")
             Dim toolsMenu As CommandBarControl = menuBar.Controls.Item(toolsMenuName)
             Dim toolsCommandBar As CommandBarPopup = CType(toolsMenu, CommandBarPopup)
 

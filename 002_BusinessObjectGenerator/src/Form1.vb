@@ -360,7 +360,7 @@ Public Class Form1
                 'Launch the Mapper
                 If MessageBox.Show("All Business Objects have been created " & vbCrLf & vbCrLf & _
                         "Would you like to run the business object mapper now?", "Business Object Generator", _
-                        MessageBoxButtons.YesNo, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.Yes Then
+                        MessageBoxButtons.YesNo, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1) = System.Windows.Forms.DialogResult.Yes Then
 
                     ShowBOMapper()
 
