@@ -16,6 +16,7 @@ Public Class Form1
         MyBase.New()
         InitializeComponent()
         _appobject = AppObject
+        _addInInstance = addInInstance
         ' This overrides the designer's single-select, so Toggle Selected can flip several table
         ' rows at once. The views list stays single-select.
         ListView1.MultiSelect = True
@@ -263,6 +264,7 @@ Public Class Form1
         Dim prj As New PartialClassBuilderProjectPicker(CType(CheckedTreeView1.SelectedNode.Tag, Project).FullName, 0)
         prj.ShowDialog()
         'Get the projects again
+        SFProject_Computer_tie.GetProjectsForComputer(My.Computer.Name)
         GetProjects()
     End Sub
 
