@@ -3,7 +3,6 @@
 ' add-in stand-ins. A business object holds the rows of one table and a current row, fills them from
 ' its data source and saves them there.
 Imports System.Runtime.Serialization
-Imports System.Windows.Forms
 Imports MicroFour.StrataFrame.Data
 
 Namespace Business

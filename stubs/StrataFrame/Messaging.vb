@@ -1,6 +1,5 @@
 ' Stand-in for the application framework's wait window (MicroFour.StrataFrame.Messaging), which no
 ' registry serves: a small window with a title and a message, shown without blocking.
-Imports System.Windows.Forms
 
 Namespace Messaging
 

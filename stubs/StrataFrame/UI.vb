@@ -1,7 +1,6 @@
 ' Stand-in for the application framework's Windows Forms controls (MicroFour.StrataFrame.UI), which
 ' no registry serves: the form and controls that Form1 is built from, as plain Windows Forms
 ' controls with the properties that its designer code sets.
-Imports System.Reflection
 Imports MicroFour.StrataFrame.Business
 
 Namespace UI

@@ -1,7 +1,6 @@
 ' Stand-ins for the framework's add-in dialogs (MicroFour.StrataFrame.AddIns), which no registry
 ' serves: plain dialogs that tie a Visual Studio project to a business-object mapper project, edit a
 ' mapper project, and stand in for the mapper itself, which generates no code here.
-Imports System.Windows.Forms
 Imports EnvDTE
 Imports EnvDTE80
 
