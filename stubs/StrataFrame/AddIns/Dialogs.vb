@@ -75,8 +75,7 @@ Namespace AddIns
             End If
             Dim ties As New DTEproject_computer_tieBO()
             ties.GetProjectsForComputer(Environment.MachineName)
-            Dim tie As DataRow = ties.CurrentDataTable.Rows.Cast(Of DataRow)().FirstOrDefault(
-                Function(row) String.Equals(CStr(row("tie_projectfullname")), _projectFullName, StringComparison.OrdinalIgnoreCase))
+            Dim tie As DataRow = ties.TieOf(_projectFullName)
             If tie Is Nothing Then
                 ties.NewRow()
                 ties.CurrentRow("tie_projectfullname") = _projectFullName

@@ -97,10 +97,14 @@ Namespace AddIns
 
         ''' <summary>The mapper project that the loaded ties give this Visual Studio project; 0 for none.</summary>
         Public Function GetProjectPKByName(ByVal projectFullName As String) As Integer
-            For Each tie As DataRow In CurrentDataTable.Rows
-                If String.Equals(CStr(tie("tie_projectfullname")), projectFullName, StringComparison.OrdinalIgnoreCase) Then Return CInt(tie("tie_proj_pk"))
-            Next
-            Return 0
+            Dim tie As DataRow = TieOf(projectFullName)
+            Return If(tie Is Nothing, 0, CInt(tie("tie_proj_pk")))
+        End Function
+
+        ''' <summary>The loaded tie of this Visual Studio project; Nothing for none.</summary>
+        Friend Function TieOf(ByVal projectFullName As String) As DataRow
+            Return CurrentDataTable.Rows.Cast(Of DataRow)().FirstOrDefault(
+                Function(tie) String.Equals(CStr(tie("tie_projectfullname")), projectFullName, StringComparison.OrdinalIgnoreCase))
         End Function
 
     End Class
