@@ -167,6 +167,34 @@ Public Class GeneratorTests
     End Sub
 
     <Fact>
+    Public Sub AProjectThatSolutionExplorerCannotFindIsReportedAndNothingIsAddedElsewhere()
+        Dim workspace As New Workspace("App", "Other")
+        Dim ide As VisualStudio.Ide = workspace.StartIde()
+        workspace.Tie("App")
+        ' App moves into a solution folder, so it is not found by name; Other stays selected.
+        Dim solution As TreeNode = ide.Window.SolutionPane.Nodes(0)
+        Dim app As TreeNode = solution.Nodes(0)
+        solution.Nodes.Remove(app)
+        solution.Nodes.Add("Folder").Nodes.Add(app)
+        ide.Window.SolutionPane.SelectedNode = solution.Nodes(0)
+        Dim told, stillOpen As Boolean
+        UseGenerator(ide, Sub(form)
+                              form.CheckedTreeView1.SelectedNode = ProjectNode(form, "App").Nodes(0)
+                              Check(form.ListView1, "Customers")
+                              Gui.WhenShown(Function(shown) shown.GetType().Name = "MessageBoxForm", Sub(box)
+                                                                                                       told = True
+                                                                                                       box.DialogResult = DialogResult.OK
+                                                                                                   End Sub)
+                              form.ToolStripButton1.PerformClick()
+                              stillOpen = form.Visible
+                          End Sub)
+        Assert.True(told)
+        Assert.True(stillOpen)
+        Assert.Equal({"Other.vbproj"}, Directory.GetFiles(workspace.ProjectFolder("Other")).Select(AddressOf Path.GetFileName))
+        Assert.Empty(workspace.RecordedItems())
+    End Sub
+
+    <Fact>
     Public Sub WithNothingCheckedGenerateDoesNothing()
         Dim workspace As New Workspace("App")
         Dim ide As VisualStudio.Ide = workspace.StartIde()

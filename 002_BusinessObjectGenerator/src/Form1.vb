@@ -372,6 +372,9 @@ Public Class Form1
 
 
             Catch ex As Exception
+                ' The error is reported and the form stays open; the items after the failed one are not generated.
+                WaitWindow1.HideWaitWindow()
+                MessageBox.Show(ex.Message, "Business Object Generator", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Finally
                 ' The wait window is hidden even when an exception was caught.
                 WaitWindow1.HideWaitWindow()
@@ -459,7 +462,7 @@ Public Class Form1
     Private Function GetProject(ByVal ProjectName As String) As EnvDTE.UIHierarchyItem
         With (GetSolution.UIHierarchyItems)
             ' This looks up the project by display name. A missing name raises an error, which
-            ' GotoProject catches.
+            ' GotoProject passes on.
             Return .Item(ProjectName)
         End With
     End Function
@@ -469,7 +472,8 @@ Public Class Form1
         Try
             GetProject(ProjectName).Select(EnvDTE.vsUISelectionType.vsUISelectionTypeSelect)
         Catch ex As Exception
-
+            ' Unselected, the project would not get the item: AddNewItem adds to whatever node is selected.
+            Throw New InvalidOperationException("The project " & ProjectName & " was not found in Solution Explorer.", ex)
         End Try
     End Sub
 
