@@ -121,6 +121,7 @@ Public Class Connect
             If commandName = "BusinessObjectGenerator.Connect.BusinessObjectGenerator" Then
                 Dim dlg As Form = new Form1(_applicationObject,_addInInstance)
                 dlg.shOWdiaLog()
+                dlg.Dispose()
                 handled = True
             End If
         End If
