@@ -373,6 +373,7 @@ Public Class Form1
 
             Catch ex As Exception
                 ' The error is reported and the form stays open; the items after the failed one are not generated.
+                ' The wait window stays on top, so it is hidden here, before the message, and not only below.
                 WaitWindow1.HideWaitWindow()
                 MessageBox.Show(ex.Message, "Business Object Generator", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Finally
