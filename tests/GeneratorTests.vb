@@ -48,10 +48,7 @@ Public Class GeneratorTests
     Public Sub WithNoSolutionOpenAMessageShowsAndTheDialogCloses()
         Dim ide As VisualStudio.Ide = VisualStudio.Ide.Start(Nothing, New Workspace().DatabaseFolder)
         Dim told As Boolean
-        Gui.WhenShown(Function(form) form.GetType().Name = "MessageBoxForm", Sub(form)
-                                                                                 told = True
-                                                                                 form.DialogResult = DialogResult.OK
-                                                                             End Sub)
+        Gui.AnswerMessage(DialogResult.OK, Sub() told = True)
         Gui.Run(Sub() ide.Window.ToolsMenu.DropDownItems(0).PerformClick())
         Assert.True(told)
         Assert.Empty(Application.OpenForms.OfType(Of Form1)())
@@ -181,10 +178,7 @@ Public Class GeneratorTests
         UseGenerator(ide, Sub(form)
                               form.CheckedTreeView1.SelectedNode = ProjectNode(form, "App").Nodes(0)
                               Check(form.ListView1, "Customers")
-                              Gui.WhenShown(Function(shown) shown.GetType().Name = "MessageBoxForm", Sub(box)
-                                                                                                       told = True
-                                                                                                       box.DialogResult = DialogResult.OK
-                                                                                                   End Sub)
+                              Gui.AnswerMessage(DialogResult.OK, Sub() told = True)
                               form.ToolStripButton1.PerformClick()
                               stillOpen = form.Visible
                           End Sub)

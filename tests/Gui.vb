@@ -32,9 +32,13 @@ Friend Module Gui
         WhenShown(Function(form) TypeOf form Is T, Sub(form) answer(CType(form, T)))
     End Sub
 
-    ''' <summary>Answers the next message box with the button.</summary>
-    Friend Sub AnswerMessage(ByVal button As DialogResult)
-        WhenShown(Function(form) form.GetType().Name = "MessageBoxForm", Sub(form) form.DialogResult = button)
+    ''' <summary>Answers the next message box with the button, after telling the test, if it asks, that it was shown.</summary>
+    Friend Sub AnswerMessage(ByVal button As DialogResult, Optional ByVal shown As Action = Nothing)
+        WhenShown(Function(form) form.GetType().Name = "MessageBoxForm",
+                  Sub(form)
+                      If shown IsNot Nothing Then shown()
+                      form.DialogResult = button
+                  End Sub)
     End Sub
 
     ''' <summary>Runs the action and rethrows what failed in it or in the answers; a form left open fails it.</summary>
