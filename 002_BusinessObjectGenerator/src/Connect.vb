@@ -2,11 +2,11 @@ Imports System
 Imports Extensibility
 Imports EnvDTE
 Imports EnvDTE80
-imports System.Resources
-imports System.Reflection
-imports System.Globalization
-imports System.Windows.Forms
-imports Microsoft.VisualStudio.CommandBars
+Imports System.Resources
+Imports System.Reflection
+Imports System.Globalization
+Imports System.Windows.Forms
+Imports Microsoft.VisualStudio.CommandBars
 
 ''' <summary>
 ''' Add-in entry point that registers one Tools-menu command and opens the generator dialog when it
@@ -119,8 +119,8 @@ Public Class Connect
 
         If executeOption = EnvDTE.vsCommandExecOption.vsCommandExecOptionDoDefault Then
             If commandName = "BusinessObjectGenerator.Connect.BusinessObjectGenerator" Then
-                Dim dlg As Form = new Form1(_applicationObject,_addInInstance)
-                dlg.shOWdiaLog()
+                Dim dlg As Form = New Form1(_applicationObject, _addInInstance)
+                dlg.ShowDialog()
                 dlg.Dispose()
                 handled = True
             End If
