@@ -63,8 +63,8 @@ Public Class Form1
                 'Set the schema data source key to the new value key of the project
                 SetSchemaDataSourceKey()
                 'Repopulate the lists based on the current project
-                PopulateTableListView()
                 PopulateViewListView()
+                PopulateTableListView()
             End If
             'Set the value
             _CurrentProjectPK = value
@@ -278,7 +278,7 @@ Public Class Form1
     ''' This fills ListView_Views from SqlViewSchema. The data source must be set first, because the
     ''' schema query runs against it.
     ''' </summary>
-    Private Sub PopulateTableListView()
+    Private Sub PopulateViewListView()
         SqlViewSchema.GetViews()
         ListView_Views.Requery(SqlViewSchema, BusinessCloneDataType.ClearAndFillFromDefaultView)
     End Sub
@@ -286,7 +286,7 @@ Public Class Form1
     ''' <summary>
     ''' This fills ListView1 from SqlTableSchema.
     ''' </summary>
-    Private Sub PopulateViewListView()
+    Private Sub PopulateTableListView()
         SqlTableSchema.GetTables()
         ListView1.Requery(SqlTableSchema, BusinessCloneDataType.ClearAndFillFromDefaultView)
     End Sub
