@@ -66,8 +66,6 @@ Public Class Form1
                 PopulateViewListView()
                 PopulateTableListView()
             End If
-            'Set the value
-            _CurrentProjectPK = value
         End Set
     End Property
 
@@ -342,7 +340,7 @@ Public Class Form1
                         FileName = TxtPreFix.Text + tblName + TxtSuffix.Text + ".vb"
                         ' The same positioning is needed for views before the record is written.
                         SqlViewSchema.NavigateToPrimaryKey(tblName)
-                        If GenerateBusinessObject(TxtPreFix.Text + tblName + TxtSuffix.Text + ".vb") Then
+                        If GenerateBusinessObject(FileName) Then
 
                             WaitWindow1.ShowWaitWindow("Adding View  " + FileName)
 
