@@ -1,6 +1,6 @@
 Imports BusinessObjectGenerator
 
-''' <summary>Job 7, through Form1 without a host.</summary>
+''' <summary>Check All, Uncheck All and Toggle Selected, through Form1 without a host.</summary>
 Public Class CheckCommandsTests
 
     Private Shared Function Checked(ByVal list As ListView) As String

@@ -2,7 +2,7 @@ Imports EnvDTE
 Imports Extensibility
 Imports BusinessObjectGenerator
 
-''' <summary>Jobs 1 to 3: the add-in's setup, its command's status and running it, in the Visual Studio stand-in.</summary>
+''' <summary>The add-in's setup, its command's status and running it, in the Visual Studio stand-in.</summary>
 Public Class ConnectTests
 
     Private Const CommandName As String = "BusinessObjectGenerator.Connect.BusinessObjectGenerator"

@@ -2,7 +2,7 @@ Imports BusinessObjectGenerator
 Imports MicroFour.StrataFrame.AddIns
 Imports MicroFour.StrataFrame.Data
 
-''' <summary>Jobs 4 to 11: the generator dialog, opened from the Tools menu of the Visual Studio stand-in.</summary>
+''' <summary>The generator dialog, opened from the Tools menu of the Visual Studio stand-in.</summary>
 Public Class GeneratorTests
 
     ''' <summary>Opens the dialog from the Tools menu and has the test work in it; returns once it is closed.</summary>
